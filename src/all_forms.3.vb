@@ -70,10 +70,12 @@ Partial Public Class all_forms
     ''' the rainfall resource.
     ''' </summary>
     Private Sub latitude_nad_ValueChanged(sender As Object, e As EventArgs) Handles latitude_nad.ValueChanged
+        latitude_deg = latitude_nad.Value
         rainfall_data()
     End Sub
 
     Private Sub longitude_nad_ValueChanged(sender As Object, e As EventArgs) Handles longitude_nad.ValueChanged
+        longitude_deg = longitude_nad.Value
         rainfall_data()
     End Sub
 

@@ -153,6 +153,7 @@ Partial Class all_forms
         Me.K_rate = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column1 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.Column2 = New System.Windows.Forms.DataGridViewTextBoxColumn()
+        Me.Column11 = New System.Windows.Forms.DataGridViewTextBoxColumn()
         Me.MenuStrip2 = New System.Windows.Forms.MenuStrip()
         Me.InfoToolStripMenuItem1 = New System.Windows.Forms.ToolStripMenuItem()
         Me.ToolStripMenuItem7 = New System.Windows.Forms.ToolStripMenuItem()
@@ -1202,7 +1203,7 @@ Partial Class all_forms
         Me.dgv1.AllowUserToResizeColumns = False
         Me.dgv1.BackgroundColor = System.Drawing.SystemColors.ControlLightLight
         Me.dgv1.ColumnHeadersHeightSizeMode = System.Windows.Forms.DataGridViewColumnHeadersHeightSizeMode.AutoSize
-        Me.dgv1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Crop, Me.DataGridViewTextBoxColumn1, Me.N_rate, Me.P_rate, Me.K_rate, Me.Column1, Me.Column2})
+        Me.dgv1.Columns.AddRange(New System.Windows.Forms.DataGridViewColumn() {Me.Crop, Me.DataGridViewTextBoxColumn1, Me.N_rate, Me.P_rate, Me.K_rate, Me.Column1, Me.Column2, Me.Column11})
         Me.dgv1.Location = New System.Drawing.Point(507, 481)
         Me.dgv1.Name = "dgv1"
         Me.dgv1.ReadOnly = True
@@ -1281,6 +1282,14 @@ Partial Class all_forms
         Me.Column2.Name = "Column2"
         Me.Column2.ReadOnly = True
         Me.Column2.Width = 85
+        '
+        'Column11
+        '
+        Me.Column11.HeaderText = "K/P"
+        Me.Column11.MinimumWidth = 6
+        Me.Column11.Name = "Column11"
+        Me.Column11.ReadOnly = True
+        Me.Column11.Width = 50
         '
         'MenuStrip2
         '
