@@ -349,6 +349,7 @@ Module fertilizer_1
             k(year) = k(year)
             all_forms.y_dry(year) = y_dm_med
             all_forms.r_dry(year) = r_dm_med
+            all_forms.n_kg_fix(year) = n_kg_fix(year)
         Next
 
 

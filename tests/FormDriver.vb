@@ -14,6 +14,8 @@ Module FormDriver
         Directory.CreateDirectory(folder)
         Environment.CurrentDirectory = folder
         If info IsNot Nothing Then File.WriteAllText("info.txt", info)
+        ' A start is a new process for the user, so the module's fixation of earlier runs is gone.
+        Array.Clear(fertilizer_1.n_kg_fix, 0, fertilizer_1.n_kg_fix.Length)
         fertilizer_calc.My.MyProject.Forms.all_forms = Nothing
         Dim form = fertilizer_calc.My.MyProject.Forms.all_forms
         form.Show()
