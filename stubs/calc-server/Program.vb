@@ -26,10 +26,13 @@ Module Program
             Using reader As New StreamReader(context.Request.InputStream)
                 body = reader.ReadToEnd()
             End Using
-            Dim bytes = Reply(If(context.Request.HttpMethod = "POST", Answer(JObject.Parse(body)), Nothing))
-            context.Response.StatusCode = If(bytes Is Nothing, 405, 200)
-            context.Response.ContentType = "application/json"
-            If bytes IsNot Nothing Then context.Response.OutputStream.Write(bytes, 0, bytes.Length)
+            If context.Request.HttpMethod = "POST" Then
+                Dim bytes = Text.Encoding.UTF8.GetBytes(JsonConvert.SerializeObject(Answer(JObject.Parse(body))))
+                context.Response.ContentType = "application/json"
+                context.Response.OutputStream.Write(bytes, 0, bytes.Length)
+            Else
+                context.Response.StatusCode = 405
+            End If
             context.Response.Close()
         Loop
     End Sub
@@ -37,11 +40,6 @@ Module Program
     ''' <summary>The data rows of a table as the program reads it: a header line, then comma-separated fields.</summary>
     Function Table(file As String) As String()()
         Return IO.File.ReadAllLines(file).Skip(1).Where(Function(l) l <> "").Select(Function(l) l.Split(","c)).ToArray()
-    End Function
-
-    Function Reply(answer As Object) As Byte()
-        If answer Is Nothing Then Return Nothing
-        Return Text.Encoding.UTF8.GetBytes(JsonConvert.SerializeObject(answer))
     End Function
 
     Function Number(row As String(), field As Integer) As Single
@@ -64,20 +62,20 @@ Module Program
             Dim harvestedDm = CSng(crop("y")) * Number(row, 4) / 100
             Dim residueDm = harvestedDm * (100 - CSng(crop("h_i"))) / CSng(crop("h_i"))
             Dim residueOff = 1 - CSng(crop("fres")) / 100
-            Dim need(2) As Single
-            need(1) = harvestedDm * CSng(crop("p_harv")) / 100 + residueDm * residueOff * Number(row, 11) / 100
-            need(2) = harvestedDm * CSng(crop("k_harv")) / 100 + residueDm * residueOff * Number(row, 12) / 100
-            Dim nExport = harvestedDm * CSng(crop("n_harv")) / 100 + residueDm * residueOff * Number(row, 10) / 100
-            Dim nAvg = Math.Max(0, nExport - CSng(crop("irrigation")) * no3Water / 1000)
+            ' N, P and K exported: harvest contents from the request, residue contents from the table.
+            Dim harvest = {"n_harv", "p_harv", "k_harv"}
+            Dim export = Enumerable.Range(0, 3).Select(Function(x) harvestedDm * CSng(crop(harvest(x))) / 100 + residueDm * residueOff * Number(row, 10 + x) / 100).ToArray()
+            Dim nAvg = Math.Max(0, export(0) - CSng(crop("irrigation")) * no3Water / 1000)
             Dim cv = CSng(crop("cv")) / 100
             Dim result As New Dictionary(Of String, String) From {
                 {"crop_id", CStr(crop("crop_n"))},
                 {"n_fert_avg", Text1(nAvg)},
                 {"n_fert_min", Text1(Math.Max(0, nAvg * (1 - cv)))},
                 {"n_fert_max", Text1(Math.Max(0, nAvg * (1 + cv)))},
-                {"p_fert", Text1(need(1))},
-                {"k_fert", Text1(need(2))}}
-            need(0) = nAvg
+                {"p_fert", Text1(export(1))},
+                {"k_fert", Text1(export(2))}}
+            ' What is still needed of each nutrient as the products are applied in order.
+            Dim need = {nAvg, export(1), export(2)}
 
             Dim cost As Single = 0, volatilization As Single = 0, appliedN As Single = 0, acidification As Single = 0
             Dim products = request("fert").Where(Function(f) CInt(f("crop_n")) = k).Take(5).ToList()
