@@ -62,7 +62,7 @@ Partial Public Class all_forms
     Public i_number_fert(20) As Integer
     Public number_crop_in_list(20) As Integer
     Public n_ferts_selected(10) As Integer
-    Public n_fert_crop(10, 4) As Integer
+    Public n_fert_crop(10, 5) As Integer
     Public i_number_fert_crop(10, 5) As Integer
     Public incorporate_crop(10, 5) As Integer
     Public basal_crop(10, 5) As Integer
@@ -101,14 +101,14 @@ Partial Public Class all_forms
 
     Public crop_name_id(20) As String
     ''' <summary>
-    ''' Shares bounds (20,4,20) with z_f_rate, z_f_cost, z_b_code and z_ferti_name, so one index
-    ''' triple addresses the matching entry in each.
+    ''' Shares bounds (20,20,4) with z_f_rate, z_f_cost, z_b_code and z_ferti_name, so one index
+    ''' triple (case, crop, product slot) addresses the matching entry in each.
     ''' </summary>
-    Public N_leach_f(20, 4, 20) As Single
-    Public z_f_rate(20, 4, 20) As Single
+    Public N_leach_f(20, 20, 4) As Single
+    Public z_f_rate(20, 20, 4) As Single
 
-    Public z_f_cost(20, 4, 20) As Single
-    Public z_b_code(20, 4, 20) As Single
+    Public z_f_cost(20, 20, 4) As Single
+    Public z_b_code(20, 20, 4) As Single
 
     Public i_basal(10) As Single
     Public z_cost(20, 10) As Single
@@ -124,7 +124,7 @@ Partial Public Class all_forms
     Public zz_n_loss(10, 10) As Single
     Public zz_n_lossp(10, 10) As Single
     Public zdelta_h(10, 10) As Single
-    Public z_ferti_name(20, 4, 20) As String
+    Public z_ferti_name(20, 20, 4) As String
     Public CaMgS(20) As Boolean
     Public Ca_exported(20) As Single
     Public Mg_exported(20) As Single

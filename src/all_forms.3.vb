@@ -141,8 +141,8 @@ Partial Public Class all_forms
 
     Private Sub Button11_Click(sender As Object, e As EventArgs) Handles Button11.Click
         Dim icount As Integer = fert_info.RowCount - 1
-        ' Removes the last row by index RowCount - 1.
-        fert_info.Rows.RemoveAt(icount)
+        ' Removes the last row by index RowCount - 1, if there is one.
+        If icount >= 0 Then fert_info.Rows.RemoveAt(icount)
     End Sub
 
     ''' <summary>
@@ -174,9 +174,9 @@ Partial Public Class all_forms
         Next
 
         ' Each coordinate is snapped to the centre of its half-degree cell, worked on the absolute
-        ' value and re-signed afterwards, so north/south and east/west round alike. Example:
-        ' longitude -3.6 gives ilo 3, fraction 0.6, so 3.75, then -3.75; latitude 40.2 gives
-        ' 40.25.
+        ' value and re-signed afterwards (zero counts as north or east), so north/south and
+        ' east/west round alike. Example: longitude -3.6 gives ilo 3, fraction 0.6, so 3.75, then
+        ' -3.75; latitude 40.2 gives 40.25.
         ilo = Int(Math.Abs(longitude_deg))
         ila = Int(Math.Abs(latitude_deg))
         deltaya = Math.Abs(longitude_deg) - ilo
@@ -190,7 +190,7 @@ Partial Public Class all_forms
         End If
         ' Str always writes a dot as decimal separator, whatever the user's culture, so keys match
         ' the resource; it pads non-negative numbers with a leading space, which Trim removes.
-        Dim lon_rounded As String = Str((ilo + longitude_min) * Math.Sign(longitude_deg))
+        Dim lon_rounded As String = Str((ilo + longitude_min) * If(longitude_deg < 0, -1, 1))
 
         If Math.Abs(latitude_min) > 0.5 Then
             LL = 0.75
@@ -198,7 +198,7 @@ Partial Public Class all_forms
             LL = 0.25
         End If
 
-        Dim lat_rounded_str As String = Str((ila + LL) * Math.Sign(latitude_deg))
+        Dim lat_rounded_str As String = Str((ila + LL) * If(latitude_deg < 0, -1, 1))
         key = Trim(lon_rounded) & ";" & Trim(lat_rounded_str)
         ' The lookup throws KeyNotFoundException when the snapped point has no row in the
         ' resource.

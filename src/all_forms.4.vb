@@ -413,14 +413,16 @@ LOOP20:
             rate_npk(js) = 0.0
             print_fert(js) = ""
         Next
+        ' The N window, the candidate count and the P and K still needed serve all three
+        ' strategies below.
+        p_min = fertilizer_1.N(i) * 0.0
+        p_max = fertilizer_1.N(i) * 0.5
+        js = 0
+        units_P = fertilizer_1.p(i) - P_budget
+        units_K = fertilizer_1.k(i) - K_budget
 
         ' strategy 1 : with N
         If fertilizer_1.N(i) > 0 And fertilizer_1.p(i) - P_budget > 0 And fertilizer_1.k(i) - K_budget > 0 Then
-            p_min = fertilizer_1.N(i) * 0.0
-            p_max = fertilizer_1.N(i) * 0.5
-            js = 0
-            units_P = fertilizer_1.p(i) - P_budget
-            units_K = fertilizer_1.k(i) - K_budget
             For its = 1 To number_fertilizer_list
                 If type_fert(its) = 7 And organic_code(its) = 0 Then
                     ' prod is the rate that brings supplied P and K closest to need in the

@@ -216,7 +216,7 @@ Partial Public Class all_forms
             End If
         Next
         P_method_cb.Text = P_method_cb.Items(0)
-        strat.SelectedItem = 3
+        strat.SelectedIndex = 3
         ' assign_vars fills vs, name_fert and name_crop. show_vars and the u1 to u3 reads below
         ' depend on those, so it must come first.
         assign_vars(lang_code)
@@ -236,8 +236,8 @@ Partial Public Class all_forms
         soil_type_num_cb.SelectedIndex = 2
     End Sub
     ''' <summary>
-    ''' selected_lang must match an entry of code_l. When none matches, the For loop ends with il at
-    ''' n_lang + 1.
+    ''' selected_lang should match an entry of code_l. When none matches (no info.txt, or a code not
+    ''' in the language table), the first language of the table is used.
     ''' </summary>
     Private Sub assign_vars(ByRef selected_lang As String)
         Dim filas As String
@@ -251,6 +251,7 @@ Partial Public Class all_forms
                 Exit For
             End If
         Next
+        If il > n_lang Then il = 1
         ' The names loaded from fertilizers_new are replaced here by the translated names, so this
         ' must run after both fertilizer files are read.
         For j = 1 To number_fertilizer_list
@@ -408,9 +409,10 @@ Partial Public Class all_forms
         tb.Dock = DockStyle.Fill
         Dim fm2 As New Form
         fm2.Controls.Add(tb)
-        ' results.txt is read from the current directory, and StreamReader throws when the file is
-        ' absent.
+        ' results.txt is read from the current directory. Before the first calculation there is
+        ' none, and nothing is shown.
         Dim file As String = CurDir() & "\results.txt"
+        If Not IO.File.Exists(file) Then Exit Sub
         Dim reader As New StreamReader(file)
         tb.Text = reader.ReadToEnd()
         reader.Close()

@@ -160,8 +160,8 @@ Partial Public Class all_forms
 
     ''' <summary>
     ''' Takes the integer part before the first "," or "." and only one digit after it. For example,
-    ''' "12,37" and "12.37" both give 12.3, whatever the culture. Except for the exact string "0",
-    ''' the input must contain a separator and at least one digit after it.
+    ''' "12,37" and "12.37" both give 12.3, whatever the culture, and "-8.5" gives -8.5. Except for
+    ''' the exact string "0", the input must contain a separator and at least one digit after it.
     ''' </summary>
     Private Function get_num(cadena As String) As Single
 
@@ -183,7 +183,7 @@ Partial Public Class all_forms
         cadena1 = cadena.Substring(0, ia)
         If cadena <> "0" Then
             cadena2 = cadena.Substring(iy + 1, 1) 'decimals
-            ans = Val(cadena1) + cadena2 / 10.000000#
+            ans = Val(cadena1) + If(cadena.StartsWith("-"), -1, 1) * cadena2 / 10.000000#
         Else
             ans = 0.000000#
         End If
@@ -231,6 +231,8 @@ Partial Public Class all_forms
         ' This waits for the reply. A non-success status does not throw here; its body is passed
         ' to the parser below.
         Dim response As String = client.PostAsync(server_addr, content).Result.Content.ReadAsStringAsync().Result
+        request.Dispose()
+        client.Dispose()
 
         ' The sums below run over every crop in the rotation, so they must start from zero here.
         input_n = 0.000000#
@@ -370,9 +372,9 @@ Partial Public Class all_forms
     Private Sub create_json()
 
 
-        ' Arrays sized 20 limit n_rotation to 20, and the total number of products across all
-        ' crops also to 20 (index 1 to 20).
-        Dim crop_list(20), crop_fertilizer(20) As Hashtable  'arrays of Hashes
+        ' crop_list limits n_rotation to 20. crop_fertilizer holds every product of the plan, up to
+        ' ten crops of five products each, the bounds of i_number_fert_crop.
+        Dim crop_list(20), crop_fertilizer(50) As Hashtable  'arrays of Hashes
         Dim params_list As Hashtable
         Dim crop_json, fasfer_list As List(Of Hashtable)
 
@@ -489,7 +491,7 @@ Partial Public Class all_forms
                     objWriter.WriteLine("")
                     objWriter.WriteLine(vs(91) + "  " + Str(Math.Round(N_fx(ijk) / u2)) + "  " + vs(75))
                     objWriter.WriteLine("")
-                    objWriter.WriteLine(vs(92) + "  " + Str(Math.Round(N_fn(ijk) / u2)) + "  " + vs(75))
+                    objWriter.WriteLine(vs(92) + "  " + Str(Math.Round(N_f(ijk) / u2)) + "  " + vs(75))
                     objWriter.WriteLine("")
                 End If
             Next

@@ -498,6 +498,8 @@ Partial Class all_forms
         Me.latitude_nad.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.latitude_nad.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
         Me.latitude_nad.Location = New System.Drawing.Point(18, 234)
+        Me.latitude_nad.Maximum = New Decimal(New Integer() {90, 0, 0, 0})
+        Me.latitude_nad.Minimum = New Decimal(New Integer() {90, 0, 0, -2147483648})
         Me.latitude_nad.Name = "latitude_nad"
         Me.latitude_nad.RightToLeft = System.Windows.Forms.RightToLeft.No
         Me.latitude_nad.Size = New System.Drawing.Size(53, 21)
@@ -555,6 +557,7 @@ Partial Class all_forms
         '
         'CEC_nad
         '
+        Me.CEC_nad.DecimalPlaces = 1
         Me.CEC_nad.Font = New System.Drawing.Font("Microsoft Sans Serif", 9.0!, System.Drawing.FontStyle.Regular, System.Drawing.GraphicsUnit.Point, CType(0, Byte))
         Me.CEC_nad.Increment = New Decimal(New Integer() {1, 0, 0, 65536})
         Me.CEC_nad.Location = New System.Drawing.Point(785, 519)

@@ -9,10 +9,9 @@ Module fertilizer_1
     Public n_h(200), p_h(200), k_h(200), n_r(200), p_r(200), k_r(200) As Single
     Public N(20), p(20), k(20), ca(20), mg(20), s(20) As Single
     ''' <summary>
-    ''' Years index 1 to 9 and yield scenarios 1 to 9, so this array caps a rotation at nine years
-    ''' even though the other arrays reach 20.
+    ''' Years index 1 to 20, as in the other arrays, and yield scenarios 1 to 9.
     ''' </summary>
-    Public n_fert_i(9, 9) As Single
+    Public n_fert_i(20, 9) As Single
     Public n_kg_crop(20), n_kg_min(20), ca_harv(200), mg_harv(200), s_harv(200), ca_res(200), mg_res(200), s_res(200) As Single
     Public n_harv(20), P_harv(20), k_harv(20), n_res(20), P_res(20), k_res(20), y(20), h_i(20), fres(20), dmh(20), dmr(20), n_min(20), n_max(20) As Single
     Public CaMgS(20) As Boolean

@@ -16,8 +16,12 @@ Public Class CropsAndSoilTests
 
     <Fact>
     Sub Start_without_info_txt_says_so()
-        Dim shown = FormDriver.Dialogs(Sub() FormDriver.StartWith(Nothing))
+        Dim form As all_forms = Nothing
+        Dim shown = FormDriver.Dialogs(Sub() form = FormDriver.StartWith(Nothing))
         Assert.Contains(shown, Function(s) s.EndsWith("info.txt does not exist"))
+        ' It still opens, in the first language of the table, with the rainfall of 0 N 0 E.
+        Assert.Contains("Wheat", form.ComboBox1.Items.Cast(Of String)())
+        Assert.Equal(1650.0F, form.P_annual)
     End Sub
 
     <Fact>
@@ -68,6 +72,11 @@ Public Class CropsAndSoilTests
         Assert.Equal(1072.0F, form.P_annual)
         Assert.Equal(234.0F, form.SD_P_annual)
         Assert.Equal(429.0F, form.P_winter)
+
+        ' A site in the southern hemisphere.
+        form = FormDriver.StartWith(String.Format(FormDriver.Madrid, "en", "http://127.0.0.1:9").Replace("40.4", "-34.6").Replace("-3.7", "-58.4"))
+        Assert.Equal(-34.6D, form.latitude_nad.Value)
+        Assert.Equal(1210.0F, form.P_annual)
     End Sub
 
     <Fact>
@@ -85,6 +94,14 @@ Public Class CropsAndSoilTests
         Assert.Equal("FertiliCalc", results(0))
         Assert.Contains("Soybean   expected yield 3000 kg/ha", results)
         Assert.Contains("Strategy  Maintenance (if soil analysis not available)", results)
+
+        ' A ten-year rotation.
+        form = FormDriver.Start()
+        For year As Integer = 1 To 10
+            FormDriver.AddCrop(form, "Wheat", 5000)
+        Next
+        form.Button2.PerformClick()
+        Assert.Equal({"Wheat", "5000", "113"}, FormDriver.Cells(form.dgv1, 9).Take(3))
     End Sub
 
     <Fact>

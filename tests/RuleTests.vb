@@ -58,5 +58,14 @@ Public Class RuleTests
         FormDriver.AddCrop(form, "Wheat", 5000)
         form.Button2.PerformClick()
         Assert.Equal({"NPK 9-18-27", "NPK 15-15-15", "NPK 8-24-8"}, form.ComboBox_best_complex.Items.Cast(Of String)())
+
+        ' With the K need met by the soil, the NP complexes are offered for the P and N need.
+        form = FormDriver.Start()
+        FormDriver.AddCrop(form, "Wheat", 5000)
+        form.P_soil.Value = 6
+        form.K_soil.Value = 300
+        form.strat.SelectedIndex = 0
+        form.Button2.PerformClick()
+        Assert.Equal({"DAP 18-46-0"}, form.ComboBox_best_complex.Items.Cast(Of String)())
     End Sub
 End Class
