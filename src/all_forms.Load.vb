@@ -12,12 +12,9 @@ Partial Public Class all_forms
     ''' </summary>
     Private Sub control_fa_Load(sender As Object, e As EventArgs) Handles MyBase.Load
 
-        Dim data2(20), k As Integer
-        Dim fname, oname As String
-        Dim n, m, j, nn, nc, i1, i2, j1 As Integer
+        Dim j, i1, j1 As Integer
         Dim crops_data() As String
-        Dim row() As String, row2() As String, row3() As String, row4() As String
-        Dim r, p, c As Integer
+        Dim row() As String, row2() As String, row3() As String
         Dim vs_all_data(), langs(), languages(), vars(), crops(), fert(), fert_lan(), fert_data_all_lan() As String
         Dim End_csf, End_prec, End_alfa, End_media As Integer
         Dim I_method, I_climate, I_texture, I_N_text, I_ph As Integer
@@ -179,7 +176,7 @@ Partial Public Class all_forms
         dgv6.DefaultCellStyle.SelectionBackColor = Color.White
         dgv6.DefaultCellStyle.SelectionForeColor = Color.Black
 
-        Dim line, data(), item, value As String
+        Dim data(), item, value As String
         Dim info() As String
 
         ' Each line of info.txt must be "key,value". A line without a comma makes data(1) out of
@@ -240,10 +237,6 @@ Partial Public Class all_forms
     ''' in the language table), the first language of the table is used.
     ''' </summary>
     Private Sub assign_vars(ByRef selected_lang As String)
-        Dim filas As String
-        Dim data() As String
-        Dim item As String
-        Dim name_code As String
         Dim il, j As Integer
 
         For il = 1 To n_lang
@@ -464,9 +457,6 @@ Partial Public Class all_forms
         TabControl1.SelectedIndex = 1
     End Sub
     Private Sub Button2b_Click(sender As Object, e As EventArgs) Handles Button2b.Click
-        Dim i, j As Integer
-        Dim jp(200) As Integer
-        Dim incr(20), xdm_harv(20) As Integer
         Dim nf, pf, kf, caf, mgf, sf, pricef As String
         If ComboBox_fertilizers.SelectedIndex <> -1 Then
             listbox_selectedb.Items.Add(ComboBox_fertilizers.SelectedItem)
@@ -488,13 +478,9 @@ Partial Public Class all_forms
             cum_k = cum_k + ck(ComboBox_fertilizers.SelectedIndex + 1)
             fert_info.ClearSelection()
         End If
-        j = listbox_selectedb.Items.Count   ' n_fert
     End Sub
 
     Private Sub fert_info_CellContentClick(sender As Object, e As DataGridViewCellEventArgs) Handles fert_info.CellContentClick
-        Dim rowi, coli As Integer
-        rowi = e.RowIndex
-        coli = e.ColumnIndex
 
     End Sub
 

@@ -33,22 +33,9 @@ Partial Public Class all_forms
     Private Sub Button3b_Click(sender As Object, e As EventArgs) Handles Button3b.Click
 
 
-        Dim rowsCnt, k As Integer
+        Dim k As Integer
 
         Dim p(200) As Integer
-        Dim k_select(8) As Integer
-
-
-        Dim incorp(30, 30) As Integer
-        Dim basal_x(8) As Integer
-
-
-        Dim zzycc(6) As Single
-        Dim zo_f_rate(8, 4) As Single	 'fert rate, name
-        Dim number_products(8) As Single
-        Dim ferti_name(8, 4) As String
-        Dim fertilizer_namex(7), fertilizer_namexz(7) As String
-        Dim zf(9) As Single
 
 
         ' This overrides the user's climate choice whenever P_annual exceeds 700, and it runs
@@ -101,9 +88,9 @@ Partial Public Class all_forms
             ' must use the same u3. Grid cells go through ToString and an implicit conversion, so
             ' they must parse in the current culture.
             price_fertz(k) = fert_info.Item(1, k - 1).Value.ToString / u3   'to update previous tables 11-11-2019 
-            cnz(k) = fert_info.Item(2, k - 1).Value.ToString / 100.000000#
-            cpz(k) = fert_info.Item(3, k - 1).Value.ToString / 100.000000#
-            ckz(k) = fert_info.Item(4, k - 1).Value.ToString / 100.000000#
+            cnz(k) = fert_info.Item(2, k - 1).Value.ToString / 100.0
+            cpz(k) = fert_info.Item(3, k - 1).Value.ToString / 100.0
+            ckz(k) = fert_info.Item(4, k - 1).Value.ToString / 100.0
             i_number_fert(k) = k1	'Number fertilizer
             i_number_fert_crop(icount_crop, k) = k1
         Next
@@ -167,7 +154,7 @@ Partial Public Class all_forms
 
 
         Dim car As String
-        Dim iy, lon, ia As Integer
+        Dim iy, ia As Integer
         Dim ans As Single
         Dim cadena1, cadena2 As String
 
@@ -176,16 +163,15 @@ Partial Public Class all_forms
             car = cadena.Substring(iy, 1)
             If car = "," Or car = "." Then
                 ia = iy
-                lon = cadena.Length - ia - 1
                 Exit For
             End If
         Next
         cadena1 = cadena.Substring(0, ia)
         If cadena <> "0" Then
             cadena2 = cadena.Substring(iy + 1, 1) 'decimals
-            ans = Val(cadena1) + If(cadena.StartsWith("-"), -1, 1) * cadena2 / 10.000000#
+            ans = Val(cadena1) + If(cadena.StartsWith("-"), -1, 1) * cadena2 / 10.0
         Else
-            ans = 0.000000#
+            ans = 0
         End If
         Return ans
 
@@ -200,15 +186,15 @@ Partial Public Class all_forms
         Dim server_addr As String
 
         Dim json_parsed As IDictionary(Of String, IDictionary(Of String, String))
-        Dim json_parsed_data(20), json_parsed_namesx(20) As IDictionary(Of String, String)
+        Dim json_parsed_data(20) As IDictionary(Of String, String)
 
 
-        input_n = 0.000000#
-        input_p = 0.000000#
-        input_k = 0.000000#
-        input_ca = 0.000000#
-        input_mg = 0.000000#
-        input_s = 0.000000#
+        input_n = 0
+        input_p = 0
+        input_k = 0
+        input_ca = 0
+        input_mg = 0
+        input_s = 0
 
         server_addr = server_name + "/" + reference_server
 
@@ -223,24 +209,21 @@ Partial Public Class all_forms
         Call create_json()
         Dim client As New Net.Http.HttpClient()
         Dim content = New Net.Http.StringContent(jsondata_inp, System.Text.Encoding.UTF8, "application/json")
-        Dim request = New Net.Http.HttpRequestMessage(Net.Http.HttpMethod.Post, server_addr)
-        request.Content = content
         ' This setting applies to the whole process and must be in place before the post is sent.
         System.Net.ServicePointManager.SecurityProtocol = Net.SecurityProtocolType.Tls12
 
         ' This waits for the reply. A non-success status does not throw here; its body is passed
         ' to the parser below.
         Dim response As String = client.PostAsync(server_addr, content).Result.Content.ReadAsStringAsync().Result
-        request.Dispose()
         client.Dispose()
 
         ' The sums below run over every crop in the rotation, so they must start from zero here.
-        input_n = 0.000000#
-        input_p = 0.000000#
-        input_k = 0.000000#
-        input_ca = 0.000000#
-        input_mg = 0.000000#
-        input_s = 0.000000#
+        input_n = 0
+        input_p = 0
+        input_k = 0
+        input_ca = 0
+        input_mg = 0
+        input_s = 0
         json_parsed = Json.JsonConvert.DeserializeObject _
                        (Of IDictionary(Of String, IDictionary(Of String, String)))(response)
 
@@ -300,7 +283,6 @@ Partial Public Class all_forms
             End If
 
 
-            Dim rate_fert As Single
             Dim rate_x As Integer
 
             ' The reply always carries five product slots, rate_0 to rate_4, and each product_n is

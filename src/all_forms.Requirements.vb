@@ -167,9 +167,6 @@ LOOP20:
         Dim j As Integer
         Dim burn_CROP As String
         burn_CROP = "0"
-        Dim i As Integer
-        Dim fx_c As Integer
-        fx_c = crops_per_type(i)
 
         If ComboBox1.SelectedIndex <> -1 Then
 
@@ -233,8 +230,6 @@ LOOP20:
 
     Private Sub Button2_Click(sender As Object, e As EventArgs) Handles Button2.Click
         Dim strategy_string(4) As String
-        Dim strateg(200) As String ' vector type allocates in array for items 0 to 200 . If item type id Integer its value will be 0, if string its value will be ""
-        Dim info_fert_strategy(200) As Single
         n_rotation = ListBox2.Items.Count
         Dim resultado As String
         Dim soil_p As String
@@ -391,7 +386,6 @@ LOOP20:
     End Sub
 
     Public Sub sort_best_complex(i As Integer)
-        Dim strategy_string(4) As String
         Dim print_fert(200) As String
         Dim prod As Single
         Dim p_min As Single

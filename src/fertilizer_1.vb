@@ -34,17 +34,15 @@ Module fertilizer_1
         Dim krpd As Single = 0.3
         Dim cv_dt() As Single = {0, -1.29, -0.84, -0.525, -0.25, 0, 0.25, 0.525, 0.84, 1.29}
         Dim d_corr As Single = 0
-        Dim dir_1 As String = ""
-        Dim tam, multk, multp, multk_ideal As Single
-        Dim year, year_p, i_cv, ysoil, rc_prev, pk_tam As Integer
+        Dim multk, multp, multk_ideal As Single
+        Dim year, year_p, i_cv, ysoil, pk_tam As Integer
         Dim ksr_nt As Single
         Dim y_yield(9) As Single
-        Dim ntk, ntp, nkg_d, dm_sh, dm_sr As Single
+        Dim ntk, nkg_d, dm_sh, dm_sr As Single
         Dim nkg_p, nfixkg_p, n_fix_kg_k, ntp_n, ntk_n, ntp_r, ntk_r, f_res As Single
         ' These locals shadow the module fields of the same names, so main leaves the module-level
         ' soil concentrations unchanged.
         Dim P_conc_soil, K_conc_soil As Single
-        dir_1 = CurDir()
         n_rotation = all_forms.n_rotation
         tillage = all_forms.tillage
         som = all_forms.som
@@ -283,7 +281,7 @@ Module fertilizer_1
             pk_tam = 1
 
             K_exported(year) = nkg_d * k_harv(year) + dm_sr * (1 - fres(year)) * k_res(year)
-            Dim k_limit, k_exp As Single
+            Dim k_exp As Single
             ' The K cap is 475 or the export, whichever is larger.
             If K_exported(year) > 475 Then
                 k_exp = K_exported(year)
@@ -344,8 +342,6 @@ Module fertilizer_1
 
             ' N takes the mean-yield scenario, index 5.
             N(year) = n_fert_i(year, 5)
-            p(year) = p(year)
-            k(year) = k(year)
             all_forms.y_dry(year) = y_dm_med
             all_forms.r_dry(year) = r_dm_med
             all_forms.n_kg_fix(year) = n_kg_fix(year)
