@@ -132,7 +132,7 @@ Partial Public Class all_forms
             cmg(i1) = Val(fert(5))
             cs(i1) = Val(fert(6))
             ' The file price is scaled down by 1000, so 450 in the file becomes 0.45. It is later
-            ' multiplied by u3 for display.
+            ' multiplied by price_factor for display.
             price_fert(i1) = Val(fert(7)) / 1000
             type_fert(i1) = Val(fert(8))
             hpern(i1) = Val(fert(9))
@@ -214,16 +214,16 @@ Partial Public Class all_forms
         Next
         P_method_cb.Text = P_method_cb.Items(0)
         strat.SelectedIndex = 3
-        ' assign_vars fills vs, name_fert and name_crop. show_vars and the u1 to u3 reads below
-        ' depend on those, so it must come first.
+        ' assign_vars fills vs, name_fert and name_crop. show_vars and the reads of the unit
+        ' factors below depend on those, so it must come first.
         assign_vars(lang_code)
         hid_group_nad.Value = 1
         show_vars()
-        ' u1 and u2 are divisors in mainx, and u3 is a multiplier in Button2b. A text entry that
-        ' Val cannot read gives 0.
-        u1 = Val(vs(104))
-        u2 = Val(vs(105))
-        u3 = Val(vs(106))
+        ' yield_factor and rate_factor are divisors in mainx, and price_factor is a multiplier in
+        ' Button2b. A text entry that Val cannot read gives 0.
+        yield_factor = Val(vs(104))
+        rate_factor = Val(vs(105))
+        price_factor = Val(vs(106))
         icount_crop = 1
         If P_annual = 0 Then
             rainfall_data()
@@ -427,8 +427,8 @@ Partial Public Class all_forms
     Sub mainx()
         Dim r, ic As Integer
         Dim xn, xp, xk As Integer
-        Dim dm_end As String
-        Dim dg_unit As Integer
+        Dim kp_ratio As String
+        Dim yield_digits As Integer
         For r = 1 To n_rotation
             ic = y(r)
             xn = N_f(r)
@@ -437,15 +437,15 @@ Partial Public Class all_forms
             ' Yields in ton/ac are shown with two decimals. Other units are rounded to whole
             ' numbers.
             If vs(11) = "ton/ac" Then
-                dg_unit = 2
+                yield_digits = 2
             Else
-                dg_unit = 0
+                yield_digits = 0
             End If
             If icase = 0 Then
-                dm_end = Str(Math.Round(fertilizer_1.k(r) / fertilizer_1.p(r), 2))
+                kp_ratio = Str(Math.Round(fertilizer_1.k(r) / fertilizer_1.p(r), 2))
                 ' The factors 2.29 and 1.2047 convert elemental P and K to P2O5 and K2O. With p =
-                ' 10, the sixth value is 22.9 before division by u2.
-                dgv1.Rows.Add(crop_name(r), Str(Math.Round(ic / u1, dg_unit)), Str(Math.Round(fertilizer_1.N(r) / u2)), Str(Math.Round(fertilizer_1.p(r) / u2)), Str(Math.Round(fertilizer_1.k(r) / u2)), Str(Math.Round(2.29 * fertilizer_1.p(r) / u2)), Str(Math.Round(1.2047 * fertilizer_1.k(r) / u2)), dm_end)
+                ' 10, the sixth value is 22.9 before division by rate_factor.
+                dgv1.Rows.Add(crop_name(r), Str(Math.Round(ic / yield_factor, yield_digits)), Str(Math.Round(fertilizer_1.N(r) / rate_factor)), Str(Math.Round(fertilizer_1.p(r) / rate_factor)), Str(Math.Round(fertilizer_1.k(r) / rate_factor)), Str(Math.Round(2.29 * fertilizer_1.p(r) / rate_factor)), Str(Math.Round(1.2047 * fertilizer_1.k(r) / rate_factor)), kp_ratio)
             End If
             ' The rotation sums are not reset here, so repeated runs keep adding to them.
             cum_n_rot += xn
@@ -470,7 +470,7 @@ Partial Public Class all_forms
             pricef = price_fert(ComboBox_fertilizers.SelectedIndex + 1)
 
 
-            fert_info.Rows.Add(ComboBox_fertilizers.SelectedItem, FormatNumber((pricef * u3), 2, TriState.True), FormatNumber(nf, 1, TriState.True, , ), FormatNumber(pf, 1, TriState.True, , ), FormatNumber(kf, 1, TriState.True, , ), FormatNumber(caf, 1, TriState.True, , ), FormatNumber(mgf, 1, TriState.True, , ), FormatNumber(sf, 1, TriState.True, ,))
+            fert_info.Rows.Add(ComboBox_fertilizers.SelectedItem, FormatNumber((pricef * price_factor), 2, TriState.True), FormatNumber(nf, 1, TriState.True, , ), FormatNumber(pf, 1, TriState.True, , ), FormatNumber(kf, 1, TriState.True, , ), FormatNumber(caf, 1, TriState.True, , ), FormatNumber(mgf, 1, TriState.True, , ), FormatNumber(sf, 1, TriState.True, ,))
             ' Each click adds the fertilizer again, so picking the same one twice counts its
             ' nutrients twice.
             cum_n = cum_n + cn(ComboBox_fertilizers.SelectedIndex + 1)

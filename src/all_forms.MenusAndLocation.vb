@@ -36,7 +36,7 @@ Partial Public Class all_forms
             cs_print = cs(index)
             pricep = price_fert(index)
 
-            fert_info.Rows.Add(ComboBox_best_complex.SelectedItem, FormatNumber(CDbl(pricep) * u3, 2, TriState.True, TriState.UseDefault, TriState.UseDefault),
+            fert_info.Rows.Add(ComboBox_best_complex.SelectedItem, FormatNumber(CDbl(pricep) * price_factor, 2, TriState.True, TriState.UseDefault, TriState.UseDefault),
                                    FormatNumber(cn_print, 1, TriState.True, TriState.UseDefault, TriState.UseDefault),
                                    FormatNumber(cp_print, 1, TriState.True, TriState.UseDefault, TriState.UseDefault),
                                    FormatNumber(ck_print, 1, TriState.True, TriState.UseDefault, TriState.UseDefault),
@@ -153,8 +153,8 @@ Partial Public Class all_forms
     End Sub
 
     Public Sub rainfall_data()
-        Dim deltaya As Single
-        Dim latitude_min, longitude_min, LL As Single
+        Dim longitude_frac As Single
+        Dim latitude_frac, longitude_cell, latitude_cell As Single
         Dim ila, ilo As Integer
         Dim dictPrecipitation As New Dictionary(Of String, String)
         Dim dictPrecipitationSD As New Dictionary(Of String, String)
@@ -179,26 +179,26 @@ Partial Public Class all_forms
         ' -3.75; latitude 40.2 gives 40.25.
         ilo = Int(Math.Abs(longitude_deg))
         ila = Int(Math.Abs(latitude_deg))
-        deltaya = Math.Abs(longitude_deg) - ilo
-        latitude_min = Math.Abs(latitude_deg) - ila
+        longitude_frac = Math.Abs(longitude_deg) - ilo
+        latitude_frac = Math.Abs(latitude_deg) - ila
         ' The test is strictly greater than, so a fraction of exactly 0.5 falls into the lower
         ' cell (x.25).
-        If Math.Abs(deltaya) > 0.5 Then
-            longitude_min = 0.75
+        If Math.Abs(longitude_frac) > 0.5 Then
+            longitude_cell = 0.75
         Else
-            longitude_min = 0.25
+            longitude_cell = 0.25
         End If
         ' Str always writes a dot as decimal separator, whatever the user's culture, so keys match
         ' the resource; it pads non-negative numbers with a leading space, which Trim removes.
-        Dim lon_rounded As String = Str((ilo + longitude_min) * If(longitude_deg < 0, -1, 1))
+        Dim lon_rounded As String = Str((ilo + longitude_cell) * If(longitude_deg < 0, -1, 1))
 
-        If Math.Abs(latitude_min) > 0.5 Then
-            LL = 0.75
+        If Math.Abs(latitude_frac) > 0.5 Then
+            latitude_cell = 0.75
         Else
-            LL = 0.25
+            latitude_cell = 0.25
         End If
 
-        Dim lat_rounded_str As String = Str((ila + LL) * If(latitude_deg < 0, -1, 1))
+        Dim lat_rounded_str As String = Str((ila + latitude_cell) * If(latitude_deg < 0, -1, 1))
         key = Trim(lon_rounded) & ";" & Trim(lat_rounded_str)
         ' The lookup throws KeyNotFoundException when the snapped point has no row in the
         ' resource.

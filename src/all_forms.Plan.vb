@@ -35,7 +35,7 @@ Partial Public Class all_forms
 
         Dim k As Integer
 
-        Dim p(200) As Integer
+        Dim fert_index(200) As Integer
 
 
         ' This overrides the user's climate choice whenever P_annual exceeds 700, and it runs
@@ -57,7 +57,7 @@ Partial Public Class all_forms
 
 
         ' Products are stored from index 1 in grid row order. If a name matches nothing in
-        ' name_fert, p(k+1) stays 0 and index 0 is used below. If a name matches twice, the last
+        ' name_fert, fert_index(k+1) stays 0 and index 0 is used below. If a name matches twice, the last
         ' match wins.
         For k = 0 To rowsCntz - 1
 
@@ -65,7 +65,7 @@ Partial Public Class all_forms
             'Called Commerc name to select composition
             For j = 1 To number_fertilizer_list
                 If name_fert(j) = fertil(k + 1) Then
-                    p(k + 1) = j
+                    fert_index(k + 1) = j
                     n_fert_crop(icount_crop, k + 1) = j	'Stores number fertilizer fertilizer(crop)
                 End If
             Next
@@ -75,7 +75,7 @@ Partial Public Class all_forms
         'Fertilizer composition
         Dim k1 As Integer
         For k = 1 To rowsCntz
-            k1 = p(k)
+            k1 = fert_index(k)
             ' Percent contents become fractions here, e.g. 46 becomes 0.46.
             ccaz(k) = cca(k1) / 100.0F
             cmgz(k) = cmg(k1) / 100.0F
@@ -84,10 +84,10 @@ Partial Public Class all_forms
             name_fertz(k) = name_fert(k1)
             organic_codez(k) = organic_code(k1)
             frac_nh4z(k) = frac_nh4(k1)
-            ' The price is divided by u3 here, and costs are multiplied by u3 when shown, so both
-            ' must use the same u3. Grid cells go through ToString and an implicit conversion, so
-            ' they must parse in the current culture.
-            price_fertz(k) = fert_info.Item(1, k - 1).Value.ToString / u3   'to update previous tables 11-11-2019 
+            ' The price is divided by price_factor here, and costs are multiplied by price_factor
+            ' when shown, so both must use the same price_factor. Grid cells go through ToString and
+            ' an implicit conversion, so they must parse in the current culture.
+            price_fertz(k) = fert_info.Item(1, k - 1).Value.ToString / price_factor   'to update previous tables 11-11-2019 
             cnz(k) = fert_info.Item(2, k - 1).Value.ToString / 100.0
             cpz(k) = fert_info.Item(3, k - 1).Value.ToString / 100.0
             ckz(k) = fert_info.Item(4, k - 1).Value.ToString / 100.0
@@ -250,22 +250,22 @@ Partial Public Class all_forms
             z_n_loss_leach(i) = get_num(json_parsed_data(i)("N_loss_leaching"))
             z_n_loss(i) = z_n_loss_volat(i) + z_N_loss_denit(i) + z_n_loss_leach(i)
 
-            Dim fen1 As Single
+            Dim dm_harvest As Single
             ' Harvested dry matter: y times dmh percent. For example, 5000 × 85 / 100 = 4250.
-            fen1 = y(i) * dmh(i) / 100.0F
-            Dim fen2 As Single
+            dm_harvest = y(i) * dmh(i) / 100.0F
+            Dim dm_residue As Single
             ' Residue dry matter from the harvest index h_i (percent), which must be nonzero. With
             ' h_i = 50, 4250 × 0.5 / 50 × 100 = 4250.
-            fen2 = fen1 * (1.0F - h_i(i) / 100.0F) / h_i(i) * 100.0F
+            dm_residue = dm_harvest * (1.0F - h_i(i) / 100.0F) / h_i(i) * 100.0F
             ' Export is the harvested part plus the residue not left in the field, (1 − fres/100).
             ' Contents are percentages.
-            P_exported(i) = fen1 * P_harv(i) / 100.0F + fen2 * (1.0F - fres(i) / 100.0F) * P_res(i) / 100.0F
-            Ca_exported(i) = fen1 * ca_harv(i) / 100.0F + fen2 * (1.0F - fres(i) / 100.0F) * ca_res(i) / 100.0F
-            Mg_exported(i) = fen1 * mg_harv(i) / 100.0F + fen2 * (1.0F - fres(i) / 100.0F) * mg_res(i) / 100.0F
-            S_exported(i) = fen1 * s_harv(i) / 100.0F + fen2 * (1.0F - fres(i) / 100.0F) * s_res(i) / 100.0F
+            P_exported(i) = dm_harvest * P_harv(i) / 100.0F + dm_residue * (1.0F - fres(i) / 100.0F) * P_res(i) / 100.0F
+            Ca_exported(i) = dm_harvest * ca_harv(i) / 100.0F + dm_residue * (1.0F - fres(i) / 100.0F) * ca_res(i) / 100.0F
+            Mg_exported(i) = dm_harvest * mg_harv(i) / 100.0F + dm_residue * (1.0F - fres(i) / 100.0F) * mg_res(i) / 100.0F
+            S_exported(i) = dm_harvest * s_harv(i) / 100.0F + dm_residue * (1.0F - fres(i) / 100.0F) * s_res(i) / 100.0F
 
-            N_exported(i) = fen1 * n_harv(i) / 100.0F + fen2 * (1.0F - fres(i) / 100.0F) * n_res(i) / 100.0F
-            K_exported(i) = fen1 * k_harv(i) / 100.0F + fen2 * (1.0F - fres(i) / 100.0F) * k_res(i) / 100.0F
+            N_exported(i) = dm_harvest * n_harv(i) / 100.0F + dm_residue * (1.0F - fres(i) / 100.0F) * n_res(i) / 100.0F
+            K_exported(i) = dm_harvest * k_harv(i) / 100.0F + dm_residue * (1.0F - fres(i) / 100.0F) * k_res(i) / 100.0F
 
 
             ' write_output prints the Ca, Mg and S balance only when CaMgS(1), the first crop, is
@@ -303,10 +303,10 @@ Partial Public Class all_forms
                 input_n = input_n + z_f_rate(icase, i, ir) * cn(rate_x) / 100.0F
             Next
 
-            Dim nx As Single
+            Dim n_lost As Single
             ' The loss percentage is applied to the running input_n, which at this point also
             ' holds the balance of earlier crops.
-            nx = z_n_lossp(i) / 100.0F * input_n
+            n_lost = z_n_lossp(i) / 100.0F * input_n
 
             input_p = input_p - P_exported(i)
             input_k = input_k - K_exported(i)
@@ -317,10 +317,10 @@ Partial Public Class all_forms
             input_s = input_s - S_exported(i) - (y(i) * dmh(i) / 100.0F * (100.0F - h_i(i)) / h_i(i)) _
                 * fres(i) / 100.0F * s_res(i) / 100.0F * burning(i)
 
-            ' The N balance subtracts N_f, burnt residue N and the loss nx, and adds fixation
+            ' The N balance subtracts N_f, burnt residue N and the loss n_lost, and adds fixation
             ' n_kg_fix.
             input_n = input_n - N_f(i) - (y(i) * dmh(i) / 100.0F * (100.0F - h_i(i)) / h_i(i)) _
-                * fres(i) / 100.0F * n_res(i) / 100.0F * burning(i) - nx + n_kg_fix(i)
+                * fres(i) / 100.0F * n_res(i) / 100.0F * burning(i) - n_lost + n_kg_fix(i)
 
             ' The z_ arrays are overwritten on each run. These zz_ copies keep the values per case
             ' for fill_tables.
@@ -358,7 +358,7 @@ Partial Public Class all_forms
         ' ten crops of five products each, the bounds of i_number_fert_crop.
         Dim crop_list(20), crop_fertilizer(50) As Hashtable  'arrays of Hashes
         Dim params_list As Hashtable
-        Dim crop_json, fasfer_list As List(Of Hashtable)
+        Dim crop_json, fert_list As List(Of Hashtable)
 
         params_list = New Hashtable 'define empty hash for parameters
         ' These key names form the request body the server reads. Renaming them changes the
@@ -394,7 +394,7 @@ Partial Public Class all_forms
         Next
 
         Dim k As Integer = 0
-        fasfer_list = New List(Of Hashtable)
+        fert_list = New List(Of Hashtable)
         For j = 1 To n_rotation
             For i = 1 To n_ferts_selected(j)
                 k = k + 1
@@ -406,7 +406,7 @@ Partial Public Class all_forms
                                        i_number_fert_crop(j, i)) 'Products selected crop n
                 crop_fertilizer(k).Add("code_inc", incorporate_crop(j, i))
                 crop_fertilizer(k).Add("code_bas", basal_crop(j, i))
-                fasfer_list.Add(crop_fertilizer(k))
+                fert_list.Add(crop_fertilizer(k))
             Next
         Next
 
@@ -420,7 +420,7 @@ Partial Public Class all_forms
         Dim parameters_v As New Hashtable
         parameters_v.Add("params", params_list)
         parameters_v.Add("list", crop_json)
-        parameters_v.Add("fert", fasfer_list)
+        parameters_v.Add("fert", fert_list)
         parameters_v.Add("coord", coord)
 
         jsondata_inp = Json.JsonConvert.SerializeObject(parameters_v,
@@ -431,7 +431,7 @@ Partial Public Class all_forms
     Public Sub write_common_data_N()
 
 
-        Dim xs, xP, xK As Single
+        Dim xN, xP, xK As Single
         Dim texto As String
 
         'writes the output from the program. The data are written in results.txt
@@ -446,14 +446,14 @@ Partial Public Class all_forms
             objWriter.WriteLine(texto)
             objWriter.WriteLine("")
             For ijk = 1 To n_rotation
-                xs = N_f(ijk)
+                xN = N_f(ijk)
                 xP = P_f(ijk)
                 xK = K_f(ijk)
-                ' Nutrient amounts are divided by u2 for display, while costs are multiplied by
-                ' u3.
-                texto = crop_name_id(ijk) + ":   " + Str(Math.Round(xs / u2)) +
-                        "  " + vs(75) + " " + Str(Math.Round(xP / u2)) + "  " + vs(76) + " " +
-                        Str(Math.Round(xK / u2)) + "  " + vs(77)
+                ' Nutrient amounts are divided by rate_factor for display, while costs are multiplied
+                ' by price_factor.
+                texto = crop_name_id(ijk) + ":   " + Str(Math.Round(xN / rate_factor)) +
+                        "  " + vs(75) + " " + Str(Math.Round(xP / rate_factor)) + "  " + vs(76) + " " +
+                        Str(Math.Round(xK / rate_factor)) + "  " + vs(77)
                 objWriter.WriteLine(texto)
                 objWriter.WriteLine("")
             Next
@@ -469,11 +469,11 @@ Partial Public Class all_forms
                     objWriter.WriteLine("*** " + vs(89) + " " + crop_name(ijk))
                     objWriter.WriteLine("")
 
-                    objWriter.WriteLine(vs(90) + "  " + Str(Math.Round(N_fn(ijk) / u2)) + "  " + vs(75))
+                    objWriter.WriteLine(vs(90) + "  " + Str(Math.Round(N_fn(ijk) / rate_factor)) + "  " + vs(75))
                     objWriter.WriteLine("")
-                    objWriter.WriteLine(vs(91) + "  " + Str(Math.Round(N_fx(ijk) / u2)) + "  " + vs(75))
+                    objWriter.WriteLine(vs(91) + "  " + Str(Math.Round(N_fx(ijk) / rate_factor)) + "  " + vs(75))
                     objWriter.WriteLine("")
-                    objWriter.WriteLine(vs(92) + "  " + Str(Math.Round(N_f(ijk) / u2)) + "  " + vs(75))
+                    objWriter.WriteLine(vs(92) + "  " + Str(Math.Round(N_f(ijk) / rate_factor)) + "  " + vs(75))
                     objWriter.WriteLine("")
                 End If
             Next
@@ -509,13 +509,13 @@ Partial Public Class all_forms
                         texto = texto + fertiliz_name(i) + " " + fert_rate(i) + " " + vs(81) + "  "
                     End If
                 Next
-                texto = texto + ",    " + vs(82) + "  " + Str(Math.Round(z_cost(icase, ijk) * u3)) +
+                texto = texto + ",    " + vs(82) + "  " + Str(Math.Round(z_cost(icase, ijk) * price_factor)) +
                         " " + vs(83)
 
                 objWriter.WriteLine(texto)
-                objWriter.WriteLine(vs(98) + " " + Str(Math.Round(delta_h(ijk) / u2)) + " " +
+                objWriter.WriteLine(vs(98) + " " + Str(Math.Round(delta_h(ijk) / rate_factor)) + " " +
                                     vs(81) + " " + vs(99))
-                objWriter.WriteLine("N  " + vs(103) + " " + Str(Math.Round(z_n_loss(ijk) / u2)) +
+                objWriter.WriteLine("N  " + vs(103) + " " + Str(Math.Round(z_n_loss(ijk) / rate_factor)) +
                                     " " + vs(81))
                 objWriter.WriteLine("N  " + vs(103) + " " + Str(Math.Round(z_n_lossp(ijk))) + " % ")
 
@@ -529,7 +529,7 @@ Partial Public Class all_forms
             If Abs(input_n) > 1.0F Or Abs(input_p) > 1.0F Or
                 Abs(input_k) > 1.0F Then
 
-                texto = vs(85) + "  " + Str(Math.Round(input_p / n_rotation / u2)) + "  " + vs(76) + ",  " + Str(Math.Round(input_k / n_rotation / u2)) + "  " + vs(77)
+                texto = vs(85) + "  " + Str(Math.Round(input_p / n_rotation / rate_factor)) + "  " + vs(76) + ",  " + Str(Math.Round(input_k / n_rotation / rate_factor)) + "  " + vs(77)
                 objWriter.WriteLine(texto)
                 objWriter.WriteLine("")
                 objWriter.WriteLine("")
@@ -537,9 +537,9 @@ Partial Public Class all_forms
 
 
             If CaMgS(1) = True Then
-                texto = vs(85) + "  " + Str(Math.Round(input_ca / n_rotation / u2)) +
-                        "  " + vs(86) + ",  " + Str(Math.Round(input_mg / n_rotation / u2)) +
-                        "  " + vs(87) + ",  " + Str(Math.Round(input_s / n_rotation / u2)) +
+                texto = vs(85) + "  " + Str(Math.Round(input_ca / n_rotation / rate_factor)) +
+                        "  " + vs(86) + ",  " + Str(Math.Round(input_mg / n_rotation / rate_factor)) +
+                        "  " + vs(87) + ",  " + Str(Math.Round(input_s / n_rotation / rate_factor)) +
                         "  " + vs(88)
                 objWriter.WriteLine(texto)
                 objWriter.WriteLine("")
@@ -584,13 +584,13 @@ Partial Public Class all_forms
 
 
             Dim row4 = New String() {crop_name(ijk), Str(Math.Round(zz_n_loss_volat(icase, ijk) /
-                u2)), Str(Math.Round(zz_N_loss_denit(icase, ijk) / u2)),
-                Str(Math.Round(zz_n_loss_leach(icase, ijk) / u2)), Str(Math.Round(zz_n_loss(icase, ijk) / u2)),
+                rate_factor)), Str(Math.Round(zz_N_loss_denit(icase, ijk) / rate_factor)),
+                Str(Math.Round(zz_n_loss_leach(icase, ijk) / rate_factor)), Str(Math.Round(zz_n_loss(icase, ijk) / rate_factor)),
                  Str(Math.Round(zz_n_lossp(icase, ijk)))}
 
-            Dim row6 = New String() {Str(Math.Round(zdelta_h(icase, ijk) / u2))}
+            Dim row6 = New String() {Str(Math.Round(zdelta_h(icase, ijk) / rate_factor))}
 
-            Dim row10 = New String() {Str(Math.Round(z_cost(icase, ijk) * u3))}
+            Dim row10 = New String() {Str(Math.Round(z_cost(icase, ijk) * price_factor))}
 
             dgv_basal.Rows.Add(row11)
             'Table has to be extended because one fertilizer will be produced 
@@ -611,10 +611,10 @@ Partial Public Class all_forms
 
 
         ' Budgets are shown as averages per crop over the rotation.
-        Dim row2 = New String() {Str(Math.Round(N_bud(icase) / n_rotation / u2)),
-            Str(Math.Round(P_bud(icase) / n_rotation / u2)), Str(Math.Round(K_bud(icase) / n_rotation / u2)),
-            Str(Math.Round(ca_bud(icase) / n_rotation / u2)), Str(Math.Round(mg_bud(icase) / n_rotation / u2)),
-            Str(Math.Round(s_bud(icase) / n_rotation / u2))}
+        Dim row2 = New String() {Str(Math.Round(N_bud(icase) / n_rotation / rate_factor)),
+            Str(Math.Round(P_bud(icase) / n_rotation / rate_factor)), Str(Math.Round(K_bud(icase) / n_rotation / rate_factor)),
+            Str(Math.Round(ca_bud(icase) / n_rotation / rate_factor)), Str(Math.Round(mg_bud(icase) / n_rotation / rate_factor)),
+            Str(Math.Round(s_bud(icase) / n_rotation / rate_factor))}
 
         dgv2.Rows.Add(row2)
         dgv2.ClearSelection()
@@ -631,23 +631,23 @@ Partial Public Class all_forms
     End Sub
 
     ''' <summary>
-    ''' With equal values, Min returns ZZ2. If either value is NaN, the comparison is False, so Min
-    ''' returns ZZ2 and Max returns ZZ1.
+    ''' With equal values, Min returns value2. If either value is NaN, the comparison is False, so Min
+    ''' returns value2 and Max returns value1.
     ''' </summary>
-    Public Function Min(ByVal ZZ1 As Single, ByVal ZZ2 As Single) As Single
+    Public Function Min(ByVal value1 As Single, ByVal value2 As Single) As Single
 
-        If ZZ1 < ZZ2 Then
-            Min = ZZ1
+        If value1 < value2 Then
+            Min = value1
         Else
-            Min = ZZ2
+            Min = value2
         End If
     End Function
 
-    Public Function Max(ByVal ZZ1 As Single, ByVal ZZ2 As Single) As Single
-        If ZZ1 < ZZ2 Then
-            Max = ZZ2
+    Public Function Max(ByVal value1 As Single, ByVal value2 As Single) As Single
+        If value1 < value2 Then
+            Max = value2
         Else
-            Max = ZZ1
+            Max = value1
         End If
     End Function
 

@@ -159,8 +159,8 @@ LOOP20:
 
     Private Sub Button1_Click(sender As Object, e As EventArgs) Handles Button1.Click
         'Adds the selected crop to the rotation
-        Dim y_C1_s As String
-        Dim minimum_n_s As String
+        Dim n_harv_s As String
+        Dim P_harv_s As String
         Dim k_harv_s As String
         Dim hi_est_s As Single
         Dim fres_est_s As Single
@@ -208,8 +208,8 @@ LOOP20:
                 End If
             Next
 
-            y_C1_s = n_harv(i_n_rotation)
-            minimum_n_s = P_harv(i_n_rotation)
+            n_harv_s = n_harv(i_n_rotation)
+            P_harv_s = P_harv(i_n_rotation)
             k_harv_s = k_harv(i_n_rotation)
             Dim ir As Single
             ' The first climate item uses a fixed 10. Otherwise the value is SD_P_annual as a
@@ -222,7 +222,7 @@ LOOP20:
 
             ' Button2_Click reads these cells back by position, columns 1 to 8, so the order of
             ' values here must match it.
-            Crop_info.Rows.Add(ComboBox1.SelectedItem, burn_CROP, Str(ir), Str(hi_est_s), Str(fres_est_s), FormatNumber(y_C1_s, 2, TriState.True), FormatNumber(minimum_n_s, 2, TriState.True), FormatNumber(k_harv_s, 2, TriState.True), "0")
+            Crop_info.Rows.Add(ComboBox1.SelectedItem, burn_CROP, Str(ir), Str(hi_est_s), Str(fres_est_s), FormatNumber(n_harv_s, 2, TriState.True), FormatNumber(P_harv_s, 2, TriState.True), FormatNumber(k_harv_s, 2, TriState.True), "0")
         End If
 
 
@@ -271,7 +271,7 @@ LOOP20:
                 P_harv(i) = CDbl(Crop_info.Item(6, i - 1).Value.ToString)
                 k_harv(i) = CDbl(Crop_info.Item(7, i - 1).Value.ToString)
                 irrigation(i) = CDbl(Crop_info.Item(8, i - 1).Value.ToString)
-                y(i) = y(i) * u1
+                y(i) = y(i) * yield_factor
                 writer.WriteLine(crop_name(i) & "   " & vs(10) & " " & y(i) & " " & vs(11))
             Next
 
@@ -388,8 +388,8 @@ LOOP20:
     Public Sub sort_best_complex(i As Integer)
         Dim print_fert(200) As String
         Dim prod As Single
-        Dim p_min As Single
-        Dim p_max As Single
+        Dim n_low As Single
+        Dim n_high As Single
         Dim js As Integer
         Dim xj_s(200) As Single
         Dim its As Integer
@@ -409,8 +409,8 @@ LOOP20:
         Next
         ' The N window, the candidate count and the P and K still needed serve all three
         ' strategies below.
-        p_min = fertilizer_1.N(i) * 0.0
-        p_max = fertilizer_1.N(i) * 0.5
+        n_low = fertilizer_1.N(i) * 0.0
+        n_high = fertilizer_1.N(i) * 0.5
         js = 0
         units_P = fertilizer_1.p(i) - P_budget
         units_K = fertilizer_1.k(i) - K_budget
@@ -427,7 +427,7 @@ LOOP20:
                     prod = (cp(its) / 100 / units_P + ck(its) / 100 / units_K) / ((cp(its) / 100 / units_P) ^ 2 + (ck(its) / 100 / units_K) ^ 2)
                     ' Only fertilizers whose N at that rate falls between zero and half of the
                     ' crop's N need are kept.
-                    If prod * cn(its) / 100 >= p_min And prod * cn(its) / 100 <= p_max Then
+                    If prod * cn(its) / 100 >= n_low And prod * cn(its) / 100 <= n_high Then
                         js += 1
                         ' Squared deviations are divided by the need, so P and K misses weigh the
                         ' same whatever their size. With cp = 15, ck = 10 and needs of 30 and 30,
@@ -459,7 +459,7 @@ LOOP20:
             For its = 1 To number_fertilizer_list
                 If type_fert(its) = 4 Then
                     prod = cp(its) / 100 / units_P
-                    If prod * cn(its) / 100 >= p_min And prod * cn(its) / 100 <= p_max Then
+                    If prod * cn(its) / 100 >= n_low And prod * cn(its) / 100 <= n_high Then
                         js += 1
                         xj_s(js) = (prod * cp(its) / 100 - units_P) ^ 2 + (prod * cn(its) / 100 - fertilizer_1.N(i)) ^ 2
                         print_fert(js) = name_fert(its)
@@ -481,39 +481,38 @@ LOOP20:
     End Sub
 
     ''' <summary>
-    ''' This is an ascending selection sort over list(MIN..max). Each name in list_name moves with
+    ''' This is an ascending selection sort over list(first..last). Each name in list_name moves with
     ''' its value, so after the sort index 1 holds the best-matching fertilizer.
     ''' </summary>
-    Sub Selectionsort_double(ByVal list() As Single, ByVal list_name() As String, ByVal MIN As Integer, ByVal max As Integer) 'sort the values stored in list along with their names in list_name
+    Sub Selectionsort_double(ByVal list() As Single, ByVal list_name() As String, ByVal first As Integer, ByVal last As Integer) 'sort the values stored in list along with their names in list_name
 
-        Dim [end] As Integer = max   ' last element _in the array
         Dim i As Integer
         Dim k As Integer
         Dim min_value As Single
-        Dim int_index As Integer
-        Dim str1 As String
+        Dim min_index As Integer
+        Dim min_name As String
 
         ' Once every earlier position holds its minimum, the last element is already in place.
-        For i = MIN To [end] - 1          'minus 1 becuase the last element will already be sorted 
+        For i = first To last - 1        'minus 1 becuase the last element will already be sorted 
             min_value = list(i)
-            str1 = list_name(i)
-            int_index = i
+            min_name = list_name(i)
+            min_index = i
 
-            For k = i + 1 To max     'start from the element after the one that has already been selected 
+            For k = i + 1 To last    'start from the element after the one that has already been selected 
                 If list(k) < min_value Then      'if the current element is less than the min...
                     min_value = list(k)          'set current element to the min variable ...
-                    str1 = list_name(k)
-                    int_index = k                'note its position in the array
+                    min_name = list_name(k)
+                    min_index = k                'note its position in the array
                 End If
             Next
 
-            ' The old list(i) must be written to int_index before list(i) is overwritten. When the
+            ' The old list(i) must be written to min_index before list(i) is overwritten. When the
             ' minimum is already at i, both writes leave the arrays unchanged.
-            list(int_index) = list(i)            'switch the values around since two elements need to be swapped
-            list_name(int_index) = list_name(i)
+            list(min_index) = list(i)            'switch the values around since two elements need to be swapped
+            list_name(min_index) = list_name(i)
 
             list(i) = min_value               'switch the values around
-            list_name(i) = str1
+            list_name(i) = min_name
 
         Next
     End Sub

@@ -54,9 +54,9 @@ Partial Public Class all_forms
     Public soil_analysis As Boolean
     Public ib_y As Single
     Public ib_r As Single
-    Public u1 As Single
-    Public u2 As Single
-    Public u3 As Single
+    Public yield_factor As Single
+    Public rate_factor As Single
+    Public price_factor As Single
     Public input_p As Single
     Public input_k As Single
     Public input_ca As Single

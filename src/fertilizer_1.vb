@@ -24,12 +24,12 @@ Module fertilizer_1
     Public efic As Single = 0.8 'nitrogen utilisation efficiency
     Public fnr As Single = 0.2 ' fraction orf residue N in culm
     Sub main()
-        Dim tam_s() As Single = {0, 8, 10, 10, 10, 10, 12}
-        Dim p_lim() As Single = {0, 10, 12, 12, 12, 12, 20}
+        Dim p_lim() As Single = {0, 8, 10, 10, 10, 10, 12}
+        Dim p_ideal() As Single = {0, 10, 12, 12, 12, 12, 20}
         Dim k_lim() As Single = {0, 100, 150, 150, 150, 150, 200}
         Dim k_ideal() As Single = {0, 100, 175, 175, 175, 175, 300}
-        Dim crce_p() As Single = {0, 1.1, 1.1, 1.5, 1.5, 2, 2.5}
-        Dim drench_pk() As Single = {0, 1.2, 1.2, 1.7, 1.7, 2, 5}
+        Dim k_fact_lim() As Single = {0, 1.1, 1.1, 1.5, 1.5, 2, 2.5}
+        Dim k_fact_ideal() As Single = {0, 1.2, 1.2, 1.7, 1.7, 2, 5}
         Dim ksr() As Single = {0, 1.68, 1.56, 1.43, 1.41, 1.31, 1.21}
         Dim krpd As Single = 0.3
         Dim cv_dt() As Single = {0, -1.29, -0.84, -0.525, -0.25, 0, 0.25, 0.525, 0.84, 1.29}
@@ -38,8 +38,8 @@ Module fertilizer_1
         Dim year, year_p, i_cv, ysoil, pk_tam As Integer
         Dim ksr_nt As Single
         Dim y_yield(9) As Single
-        Dim ntk, nkg_d, dm_sh, dm_sr As Single
-        Dim nkg_p, nfixkg_p, n_fix_kg_k, ntp_n, ntk_n, ntp_r, ntk_r, f_res As Single
+        Dim ntk, dm_harv, dm_sh, dm_sr As Single
+        Dim dm_hp, n_sh, n_fix_kg_k, n_hp, ntk_n, n_sr, n_rp, f_res As Single
         ' These locals shadow the module fields of the same names, so main leaves the module-level
         ' soil concentrations unchanged.
         Dim P_conc_soil, K_conc_soil As Single
@@ -93,13 +93,13 @@ Module fertilizer_1
         ksr_nt = ksr(ysoil)
         For year = 1 To n_rotation
             If (strategy = 1 Or strategy = 2) Then
-                multp = tam_s(ysoil)
-                multk = k_lim(ysoil)
-                multk_ideal = crce_p(ysoil)
-            Else
                 multp = p_lim(ysoil)
+                multk = k_lim(ysoil)
+                multk_ideal = k_fact_lim(ysoil)
+            Else
+                multp = p_ideal(ysoil)
                 multk = k_ideal(ysoil)
-                multk_ideal = drench_pk(ysoil)
+                multk_ideal = k_fact_ideal(ysoil)
             End If
             ' The rotation is treated as a cycle: with three years, year 1 takes year 3 as its
             ' predecessor.
@@ -150,27 +150,27 @@ Module fertilizer_1
                 dm_sh = y_yield(i_cv) * dmh(year)
                 dm_sr = dm_sh * (1 - h_i(year)) / h_i(year)
                 ' This holds the previous year's harvested dry matter.
-                nkg_p = y(year_p) * dmh(year_p)
+                dm_hp = y(year_p) * dmh(year_p)
                 Dim dm_rp As Single = y(year_p) * dmh(year_p) * (1 - h_i(year_p)) / h_i(year_p)
-                nfixkg_p = dm_sh * ntk
-                ntp_r = dm_sr * n_res(year)
-                ntp_n = nkg_p * ntk_n
-                ntk_r = dm_rp * n_res(year_p)
+                n_sh = dm_sh * ntk
+                n_sr = dm_sr * n_res(year)
+                n_hp = dm_hp * ntk_n
+                n_rp = dm_rp * n_res(year_p)
                 ' Fixing or tilled predecessors release more residue N: 0.5 with neither, 0.9 with
                 ' both.
                 f_res = 0.5 + 0.2 * (n_fix_code(year_p) + tillage)
                 ' Residue N from the previous crop is zero when it was burnt or when fres was 0.
-                n_kg_min(year) = (1 - burn) * f_res * fres(year_p) * ntk_r 'nitrogen from decomposition of residues - note I use fres(i)=0 if all residues are removed
+                n_kg_min(year) = (1 - burn) * f_res * fres(year_p) * n_rp 'nitrogen from decomposition of residues - note I use fres(i)=0 if all residues are removed
                 If crop_type(year) <> "Trees" Then
                     If n_fix = 0 Then
                         ' N balance: end target plus demand with the culm share, minus residue
                         ' release, the culm share of last year's N and other inputs. d_corr must
                         ' stay below 1.
-                        n_fert_i(year, i_cv) = (n_end + (1 + fnr) * (nfixkg_p + ntp_r) - (1 - burn) * f_res * fres(year_p) * ntk_r - fnr * (ntp_n + ntk_r) - n_other) / (1 - d_corr)
+                        n_fert_i(year, i_cv) = (n_end + (1 + fnr) * (n_sh + n_sr) - (1 - burn) * f_res * fres(year_p) * n_rp - fnr * (n_hp + n_rp) - n_other) / (1 - d_corr)
                     Else
                         ' Fixed N is a percentage of the same total demand.
-                        n_fix_kg_k = (1 + fnr) * (nfixkg_p + ntp_r) * n_fix_per / 100
-                        n_fert_i(year, i_cv) = (n_end + (1 + fnr) * (nfixkg_p + ntp_r) - (1 - burn) * f_res * fres(year_p) * ntk_r - fnr * (ntp_n + ntk_r) - n_other - n_fix_kg_k) / (1 - d_corr)
+                        n_fix_kg_k = (1 + fnr) * (n_sh + n_sr) * n_fix_per / 100
+                        n_fert_i(year, i_cv) = (n_end + (1 + fnr) * (n_sh + n_sr) - (1 - burn) * f_res * fres(year_p) * n_rp - fnr * (n_hp + n_rp) - n_other - n_fix_kg_k) / (1 - d_corr)
                         n_kg_fix(year) = n_fix_kg_k
                         If n_fert_i(year, i_cv) < 0 Then
                             n_fert_i(year, i_cv) = 0
@@ -197,14 +197,14 @@ Module fertilizer_1
 
             Next
 
-            nkg_d = y(year) * dmh(year)
-            dm_sr = nkg_d * (1 - h_i(year)) / h_i(year)
+            dm_harv = y(year) * dmh(year)
+            dm_sr = dm_harv * (1 - h_i(year)) / h_i(year)
             pk_tam = 1
             Dim p_limit, p_exp As Single
             ' Harvest P scales the P target between 1 and 2 times. A harvest P of 55 gives 1.5, so
             ' a target of 10 becomes 15. multp is reset each year, so this scaling does not
             ' compound.
-            p_limit = (nkg_d * P_harv(year) - 10) / 30
+            p_limit = (dm_harv * P_harv(year) - 10) / 30
             If p_limit > 2 Then
                 p_limit = 2
             End If
@@ -214,11 +214,11 @@ Module fertilizer_1
             multp = p_limit * multp
 
             'Note here - it is possible to risk losing one of the variables....there are cases when all Ca, Mg, and S are exported.
-            P_exported(year) = nkg_d * P_harv(year) + dm_sr * (1 - fres(year)) * P_res(year)
-            Ca_exported(year) = nkg_d * ca_harv(year) + dm_sr * (1 - fres(year)) * ca_res(year)
-            Mg_exported(year) = nkg_d * mg_harv(year) + dm_sr * (1 - fres(year)) * mg_res(year)
-            S_exported(year) = nkg_d * s_harv(year) + dm_sr * (1 - fres(year)) * s_res(year)
-            N_exported(year) = nkg_d * n_harv(year) + dm_sr * (1 - fres(year)) * n_res(year)
+            P_exported(year) = dm_harv * P_harv(year) + dm_sr * (1 - fres(year)) * P_res(year)
+            Ca_exported(year) = dm_harv * ca_harv(year) + dm_sr * (1 - fres(year)) * ca_res(year)
+            Mg_exported(year) = dm_harv * mg_harv(year) + dm_sr * (1 - fres(year)) * mg_res(year)
+            S_exported(year) = dm_harv * s_harv(year) + dm_sr * (1 - fres(year)) * s_res(year)
+            N_exported(year) = dm_harv * n_harv(year) + dm_sr * (1 - fres(year)) * n_res(year)
             ' A missing Ca, Mg or S residue content matters only when some residue leaves the
             ' field. With fres 1 the residue term is zero.
             If (ca_res(year) > 0) And (mg_res(year) > 0) And (s_res(year) > 0) Then
@@ -280,7 +280,7 @@ Module fertilizer_1
             ' Reset here because the P loop may have raised pk_tam.
             pk_tam = 1
 
-            K_exported(year) = nkg_d * k_harv(year) + dm_sr * (1 - fres(year)) * k_res(year)
+            K_exported(year) = dm_harv * k_harv(year) + dm_sr * (1 - fres(year)) * k_res(year)
             Dim k_exp As Single
             ' The K cap is 475 or the export, whichever is larger.
             If K_exported(year) > 475 Then
