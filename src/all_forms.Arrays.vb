@@ -3,14 +3,7 @@ Partial Public Class all_forms
 
     'Required by the Windows Form Designer
 
-    ''' <summary>
-    ''' VB array bounds are upper indices, so (90) gives 91 slots, 0 to 90. The same rule applies to
-    ''' every declaration below.
-    ''' </summary>
     Public type_name(90) As String
-    ''' <summary>
-    ''' 101 x 301 = 30401 strings per table, allocated when the form is constructed.
-    ''' </summary>
     Public vs_all(100, 300) As String
     Public name_crop_all(100, 300) As String
     Public name_fert_all(100, 300) As String
@@ -184,13 +177,7 @@ Partial Public Class all_forms
     Public hpern(900) As Integer
     Public limeperq(900) As Integer
     Public organic_code(900) As Integer
-    ''' <summary>
-    ''' 5 x 4 x 3 x 6 = 360 entries.
-    ''' </summary>
     Public f_denit(4, 3, 2, 5) As Single ' (number n crop incorpore, basal, intercrop, timing)
-    ''' <summary>
-    ''' 3 x 3 x 3 x 34 x 3 = 2754 entries.
-    ''' </summary>
     Public f_volat(2, 2, 2, 33, 2) As Single ' (n_min/n_organic/kg n organic/ kg n fert, no inc/inc, after_apply, sandysoil)
     Public frac_nh4(900) As Single
     Public name_fert(900) As String

@@ -9,25 +9,6 @@ Imports Newtonsoft.Json
 Partial Public Class all_forms
     Inherits System.Windows.Forms.Form
 
-
-    'Data entry
-
-
-
-    'Balances by crop
-
-    'P and K complex
-
-
-    'For each crop
-
-    'Array for the product chosen for each crop
-
-    'For P balance
-
-
-
-
     'Zerocal main program (management program)
 
     Private Sub Button3b_Click(sender As Object, e As EventArgs) Handles Button3b.Click

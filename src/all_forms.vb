@@ -43,10 +43,6 @@ Partial Public Class all_forms
     Public server_name As String
 
     'System information declared global
-    ''' <summary>
-    ''' Integer and Single fields start at 0 and Boolean fields at False. A read before the inputs
-    ''' are loaded therefore sees zero rather than raising an error.
-    ''' </summary>
     Public n_rotation As Integer
     Public tillage As Integer
     Public i As Integer
@@ -95,10 +91,6 @@ Partial Public Class all_forms
     Public strategy As Integer
     Public n_crops As Integer
     Public som As Single
-    ''' <summary>
-    ''' Running totals kept in Single hold about seven significant digits. Above 16,777,216 not
-    ''' every whole number can be stored, so 16,777,217 is stored as 16,777,216.
-    ''' </summary>
     Public cum_n As Single
     Public cum_p As Single
     Public cum_k As Single
