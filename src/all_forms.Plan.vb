@@ -356,7 +356,7 @@ Partial Public Class all_forms
         ' SelectedIndex is 0-based, while the strategy sent is 1-based.
         params_list.Add("strategy", strat.SelectedIndex + 1)
         params_list.Add("tillage", tillage)
-        params_list.Add("no3_water", CDbl(nno3_nad.Value.ToString))
+        params_list.Add("no3_water", CDbl(nno3_nad.Value))
 
         crop_json = New List(Of Hashtable)
         For i = 1 To n_rotation

@@ -305,9 +305,9 @@ LOOP20:
 
             ' factor_option_P is indexed by the position of the chosen P analysis method, and it
             ' scales the entered soil P value.
-            P_conc_soil = CDbl(factor_option_P(P_method_cb.SelectedIndex).ToString) * CDbl(P_soil.Value.ToString)    ' soil P analysis  (mg/kg source???)
-            K_conc_soil = CDbl(K_soil.Value.ToString)     ' soil K analysis (mg/ kg)
-            som = CDbl(OrgMat.Value.ToString) ' input soil organic matter, 2% is predefined
+            P_conc_soil = CDbl(factor_option_P(P_method_cb.SelectedIndex).ToString) * CDbl(P_soil.Value)    ' soil P analysis  (mg/kg source???)
+            K_conc_soil = CDbl(K_soil.Value)     ' soil K analysis (mg/ kg)
+            som = CDbl(OrgMat.Value) ' input soil organic matter, 2% is predefined
             If som = 0 Then
                 ' An organic matter of 0 is treated as not entered, and the 2 % default is used
                 ' instead.
