@@ -1,7 +1,5 @@
 Imports System.Math
 Imports System.IO
-Imports System.Windows
-Imports System.Security.Cryptography
 
 Partial Public Class all_forms
     Inherits System.Windows.Forms.Form

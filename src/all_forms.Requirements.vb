@@ -1,7 +1,5 @@
 Imports System.IO
-Imports Newtonsoft.Json
 Imports System.Math
-Imports System.Net.Http
 
 Partial Public Class all_forms
     Inherits System.Windows.Forms.Form
