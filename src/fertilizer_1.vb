@@ -34,7 +34,7 @@ Module fertilizer_1
         Dim krpd As Single = 0.3
         Dim cv_dt() As Single = {0, -1.29, -0.84, -0.525, -0.25, 0, 0.25, 0.525, 0.84, 1.29}
         Dim d_corr As Single = 0
-        Dim multk, multp, multk_ideal As Single
+        Dim multk, multp, multk_fact As Single
         Dim year, year_p, i_cv, ysoil, pk_tam As Integer
         Dim ksr_nt As Single
         Dim y_yield(9) As Single
@@ -95,11 +95,11 @@ Module fertilizer_1
             If (strategy = 1 Or strategy = 2) Then
                 multp = p_lim(ysoil)
                 multk = k_lim(ysoil)
-                multk_ideal = k_fact_lim(ysoil)
+                multk_fact = k_fact_lim(ysoil)
             Else
                 multp = p_ideal(ysoil)
                 multk = k_ideal(ysoil)
-                multk_ideal = k_fact_ideal(ysoil)
+                multk_fact = k_fact_ideal(ysoil)
             End If
             ' The rotation is treated as a cycle: with three years, year 1 takes year 3 as its
             ' predecessor.
@@ -299,7 +299,7 @@ Module fertilizer_1
                         k(year) = 0
                     Else
                         Do
-                            k(year) = 10 * ksr_nt * krpd * multk_ideal / pk_tam * (multk - K_conc_soil)
+                            k(year) = 10 * ksr_nt * krpd * multk_fact / pk_tam * (multk - K_conc_soil)
                             If k(year) > k_exp Then
                                 pk_tam = pk_tam + 1
                             Else
@@ -311,7 +311,7 @@ Module fertilizer_1
                     pk_tam = 1
                     If K_conc_soil < multk Then
                         Do
-                            k(year) = K_exported(year) + 10 * ksr_nt * krpd * multk_ideal / pk_tam * (multk - K_conc_soil)
+                            k(year) = K_exported(year) + 10 * ksr_nt * krpd * multk_fact / pk_tam * (multk - K_conc_soil)
                             If k(year) > k_exp Then
                                 pk_tam = pk_tam + 1
                             Else
