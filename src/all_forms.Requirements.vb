@@ -414,7 +414,7 @@ LOOP20:
         units_K = fertilizer_1.k(i) - K_budget
 
         ' strategy 1 : with N
-        If fertilizer_1.N(i) > 0 And fertilizer_1.p(i) - P_budget > 0 And fertilizer_1.k(i) - K_budget > 0 Then
+        If fertilizer_1.N(i) > 0 And units_P > 0 And units_K > 0 Then
             For its = 1 To number_fertilizer_list
                 If type_fert(its) = 7 And organic_code(its) = 0 Then
                     ' prod is the rate that brings supplied P and K closest to need in the
